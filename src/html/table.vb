@@ -1,0 +1,106 @@
+Imports System
+Imports System.Text
+Imports System.Drawing
+
+Namespace html
+    <Serializable()> _
+    Public Class Table
+        Public Width As Integer
+        Public Height As Integer
+        Public x As Integer
+        Public y As Integer
+        Public p1, p2, p3, p4 As Point
+        Public Rows As Rows
+        Public Columns As Columns
+        Public Cells As Cells
+        Public HorizontalLines As Lines
+        Public VerticalLines As Lines
+        ''' <summary>
+        ''' Must run before draw or get_html, since every collection field starts as Nothing.
+        ''' </summary>
+        Public Sub init()
+            Me.Rows = New Rows
+            Me.Columns = New Columns
+            Me.Cells = New Cells
+            Me.HorizontalLines = New Lines
+            Me.VerticalLines = New Lines
+        End Sub
+
+
+        ''' <summary>
+        ''' Outline size comes from corner points: p1=(10,20), p2=(110,20), p3=(10,70) draws a 100
+        ''' by 50 rectangle.
+        ''' </summary>
+        Public Sub draw(ByVal g As Graphics)
+            Dim x As Integer = p1.X
+            Dim y As Integer = p1.Y
+            Dim w As Integer = p2.X - p1.X
+            Dim h As Integer = p3.Y - p1.Y
+            g.DrawRectangle(Pens.Black, x, y, w, h)
+            Dim c As Integer
+            Dim r As Integer
+            Dim xc As Cell
+            ' Starts at 1, so row 0 and cell (0,0) are drawn only by the outline; each (r,0) and
+            ' (0,c) cell must exist or draw throws.
+            For r = 1 To Me.Rows.Count - 1
+                xc = Me.get_cell(r, 0)
+                xc.draw(g)
+            Next
+            For c = 1 To Me.Columns.Count - 1
+                xc = Me.get_cell(0, c)
+                xc.draw(g)
+            Next
+
+        End Sub
+        Public Function get_html() As String
+            Dim c As Integer
+            Dim r As Integer
+            Dim s As ArrayList
+            Dim TrueBuffer As New StringBuilder
+            Dim x As Cell
+            Dim y As Integer
+            TrueBuffer.AppendLine(String.Concat("<TABLE x:str border=0 cellspacing=0 cellpadding=0 width=", Me.Width, ">"))
+            For y = 0 To (Me.Columns.Count - 1)
+                TrueBuffer.AppendLine(String.Concat("  <COL width=", Me.Columns(y).Width, " />"))
+            Next
+            For r = 0 To Me.Rows.Count - 1
+                TrueBuffer.AppendLine(String.Concat("<TR height=", Me.Rows(r).Height, ">"))
+                For c = 0 To Me.Columns.Count - 1
+                    x = Me.get_cell(r, c)
+                    ' Cells covered by another cell's span are left out entirely so the row keeps
+                    ' its column count.
+                    If x.Skip Then
+                        Continue For
+                    End If
+                    s = New ArrayList
+                    s.Add(String.Concat("class=", x.class_num))
+                    ' Span attributes are written only when not 1, the HTML default.
+                    If Not (x.ColSpan = 1) Then
+                        s.Add(String.Concat("colspan=", x.ColSpan))
+                    End If
+                    If Not (x.RowSpan = 1) Then
+                        s.Add(String.Concat("rowspan=", x.RowSpan))
+                    End If
+                    TrueBuffer.AppendLine(String.Concat("  <td ", String.Join(" ", DirectCast(s.ToArray(GetType(String)), String())), ">", Common.filter_html_char(x.value), "</td>"))
+                Next
+                TrueBuffer.AppendLine("</TR>")
+            Next
+            TrueBuffer.AppendLine("</TABLE>")
+            Return TrueBuffer.ToString()
+        End Function
+        ''' <summary>
+        ''' Linear search; the first match wins on duplicates, and a missing position returns
+        ''' Nothing.
+        ''' </summary>
+        Public Function get_cell(ByVal r As Integer, ByVal c As Integer) As Cell
+            Dim i As Integer
+            For i = 0 To Me.Cells.Count - 1
+                If ((Me.Cells(i).Rs = r) AndAlso (Me.Cells(i).Cs = c)) Then
+                    Return Me.Cells(i)
+                End If
+            Next
+            Return Nothing
+        End Function
+
+    End Class
+End Namespace

@@ -1,0 +1,5 @@
+''' <summary>
+''' Declares no members; it is an empty type in this namespace.
+''' </summary>
+Public Class pic_mem
+End Class
