@@ -1,6 +1,37 @@
 Public Class clsAspnet
     Public dt As DataTable
     Public databaseType As String = ""
+    ''' <summary>
+    ''' True makes getSeekby give "".
+    ''' </summary>
+    Public giveUpSeek As Boolean = False
+    ''' <summary>
+    ''' The page's name part that the generated code writes after "Cls": "News" gives
+    ''' ClsNews.sysGrid.
+    ''' </summary>
+    Public dirName2 As String = ""
+    ''' <summary>
+    ''' The width of createForm's tables, in percent.
+    ''' </summary>
+    Public narrowFormWidth As Integer = 100
+
+    ''' <summary>
+    ''' Lower-cases name, drops each underscore and upper-cases the letter after it: "user_name"
+    ''' gives "userName", "ADDRESS" gives "address".
+    ''' </summary>
+    Public Function UnderlineToCamel(ByVal name As String) As String
+        Dim parts As String() = name.ToLower().Split("_"c)
+        For n As Integer = 1 To parts.Length - 1
+            If parts(n).Length > 0 Then
+                parts(n) = parts(n).Substring(0, 1).ToUpper() & parts(n).Substring(1)
+            End If
+        Next
+        Return String.Join("", parts)
+    End Function
+
+    Public Function getTableName() As String
+        Return dt.TableName
+    End Function
 
     ''' <summary>
     ''' Case numbers count only rows with a non-empty 字段名, so a blank row, such as the one dsInit

@@ -2,7 +2,8 @@
 ''' Holds two bitmaps and the DataTables built from them. Each pixel becomes R+G+B, so values run
 ''' from 0 to 765, and exactly 765 (255*3) is pure white. Table rows are image rows (y) and table
 ''' columns are image columns (x). bmp, bmp_2_color and all three tables must be assigned before
-''' init, because the builders call Clear and Columns.Add on them but never create them.
+''' init, because the builders call Clear and Columns.Add on them but never create them; Ctl_cut1
+''' before auto_cut, which hands it the regions it finds.
 ''' </summary>
 Public Class pic_Distinguish
 
@@ -12,6 +13,7 @@ Public Class pic_Distinguish
     Public pic_dt_2_color As DataTable
     Public pic_dt_color_change As DataTable
     Public dlg_progress As dlg_jingdu
+    Public Ctl_cut1 As ctl_cut
     ''' <summary>
     ''' int_white_columns_rows fills both arrays with DBNull counts from pic_dt_color_change.
     ''' get_height refills white_rows with counts of pixels at 765, so the meaning depends on which
@@ -26,7 +28,8 @@ Public Class pic_Distinguish
         ' pic_dt_2_color, and init_pic_table2 uses both.
         init_pic_table()
         ' The binarising step after this writes into pic_dt_color_change, whose columns come from
-        ' init_pic_color_change_table.
+        ' init_pic_color_change_table, once pic_dt has its columns.
+        init_pic_color_change_table()
         init_pic_table2()
         二值化图象数据()
     End Sub
@@ -355,18 +358,16 @@ Public Class pic_Distinguish
                     sum_white = sum_white + 1
                 End If
             Next
-            ' A row with at least 10% white pixels resets the run; an image 200 pixels wide needs
-            ' 20.
-            If 0.1 * (pic_cols + 1) <= sum_white Then
-                sum_white_dot = 0
-                If is_line = True Then
-                    sum_white_dot = 0
-                End If
+            ' A row with fewer than 10% white pixels adds to the run; in an image 200 pixels wide
+            ' a row with 20 ends it.
+            is_line = 0.1 * (pic_cols + 1) > sum_white
+            If is_line Then
+                sum_white_dot = sum_white_dot + 1
             End If
-            ' A run of at least min_height rows (30) becomes a full-width region starting
-            ' sum_white_dot rows above i.
-            If sum_white_dot >= min_height Then
-                line_no = i - sum_white_dot
+            ' A run of at least min_height rows (30) becomes a full-width region when it ends,
+            ' before a whiter row or at the last row.
+            If (Not is_line OrElse i = pic_rows) AndAlso sum_white_dot >= min_height Then
+                line_no = If(is_line, i + 1, i) - sum_white_dot
                 mem_tr = mem_table.newTr()
                 mem_td = mem_table.newTd()
                 mem_td.x = 0
@@ -375,6 +376,9 @@ Public Class pic_Distinguish
                 mem_td.h = sum_white_dot
                 mem_tr.AddTd(mem_td)
                 mem_table.trs.Add(mem_tr)
+            End If
+            If Not is_line Then
+                sum_white_dot = 0
             End If
         Next
         Return mem_table
@@ -826,6 +830,7 @@ Public Class pic_Distinguish
         x_value = 0
         h_value = 2
         w_value = bmp.Width
+        Ctl_cut1.img.gSetrecord(mem_dt)
 
     End Function
 

@@ -16,6 +16,10 @@ Namespace html
         Public HorizontalLines As Lines
         Public VerticalLines As Lines
         ''' <summary>
+        ''' Rows of regions, ready on a New Table without init.
+        ''' </summary>
+        Public trs As New List(Of Tr)
+        ''' <summary>
         ''' Must run before draw or get_html, since every collection field starts as Nothing.
         ''' </summary>
         Public Sub init()
@@ -81,7 +85,7 @@ Namespace html
                     If Not (x.RowSpan = 1) Then
                         s.Add(String.Concat("rowspan=", x.RowSpan))
                     End If
-                    TrueBuffer.AppendLine(String.Concat("  <td ", String.Join(" ", DirectCast(s.ToArray(GetType(String)), String())), ">", Common.filter_html_char(x.value), "</td>"))
+                    TrueBuffer.AppendLine(String.Concat("  <td ", String.Join(" ", DirectCast(s.ToArray(GetType(String)), String())), ">", Common.filter_html_char(x.Text), "</td>"))
                 Next
                 TrueBuffer.AppendLine("</TR>")
             Next
@@ -100,6 +104,14 @@ Namespace html
                 End If
             Next
             Return Nothing
+        End Function
+
+        Public Function newTr() As Tr
+            Return New Tr
+        End Function
+
+        Public Function newTd() As Td
+            Return New Td
         End Function
 
     End Class

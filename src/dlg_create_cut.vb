@@ -1,0 +1,7 @@
+''' <summary>
+''' A dialog of the program that power.vb creates when it starts; declared without members, as no
+''' job opens it.
+''' </summary>
+Public Class dlg_create_cut
+    Inherits Form
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' A control of the program that power.vb names only in signatures; declared without members, as
+''' no job uses it.
+''' </summary>
+Public Class uc_file_select
+    Inherits UserControl
+End Class
