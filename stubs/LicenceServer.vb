@@ -1,7 +1,6 @@
 ' Stand-in for the maker's licence server, which can't be had. It answers the SOAP 1.1 operations
 ' that renvezo_reg_check.Service sends, and always refuses: no login, no registration, expired,
 ' locked, no use left, and empty strings.
-Imports System.IO
 Imports System.Net
 Imports System.Text
 
