@@ -786,17 +786,14 @@ Public Class pic_Distinguish
                     '    是行中点
                     line_count = line_count + 1
                     is_line = True
-                    ' Each start adds top_height onto the current y_value, so offsets from earlier
-                    ' lines carry over.
                     old_y_value = y_value + top_height
-                    y_value = old_y_value
                 End If
             Else
                 '    处于行上的话，查看是否该行白点少于3个，是的话，证明不处于行
                 If sum_dot < 3 Then
                     is_line = False
                     '    计算高度
-                    h_value = y_value + top_height + height
+                    h_value = height
                     ' Int floors, so a height of 7 puts the centre 3 rows below top_height.
                     old_y_value = y_value + top_height + Int(height / 2)
 

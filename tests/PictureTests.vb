@@ -64,15 +64,19 @@ Public Class PictureTests
 
     <Fact>
     Public Sub AutoSplitDivHandsItsLinesToCtlCut()
+        ' Each line is at the region's top plus its middle row, and as high as its white rows.
         Dim picture As Bitmap = Banded(200, 100, Color.Black, Color.White, 30, 34)
+        Using g As Graphics = Graphics.FromImage(picture)
+            g.FillRectangle(Brushes.White, 0, 60, 200, 5)
+        End Using
         Dim pic As pic_Distinguish = Analysed(picture)
         Dim area As New DataTable
         area.Columns.Add("w", GetType(Integer))
         area.Columns.Add("h", GetType(Integer))
         Dim cut As New ctl_cut
-        pic.auto_split_div(area.Rows.Add(200, 100), cut, picture, picture, 0, 0)
-        Assert.Equal(1, cut.img.records.Rows.Count)
-        Assert.Equal(200, cut.img.records.Rows(0)("w"))
+        pic.auto_split_div(area.Rows.Add(200, 100), cut, picture, picture, 0, 10)
+        Assert.Equal({New Object() {0, 42, 200, 4}, New Object() {0, 72, 200, 4}},
+            cut.img.records.Rows.Cast(Of DataRow).Select(Function(r) New Object() {r("x"), r("y"), r("w"), r("h")}).ToArray())
     End Sub
 
     <Fact>
