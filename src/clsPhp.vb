@@ -4,7 +4,7 @@ Public Class clsPhp
 
     Public Function createCheckExist() As String
         Dim str As String
-        str = str + vbTab + "$seekSql='SELECT count(*) AS cnt FROM " & lcase(dt.TableName) & " WHERE " & getSeekby() & "';" + vbCr
+        str = str + vbTab + "$seekSql=""SELECT count(*) AS cnt FROM " & lcase(dt.TableName) & " WHERE " & getSeekby() & """;" + vbCr
 
         str = str + vbTab + "try{" + vbCr
         str = str + vbTab + vbTab + "$cursor=$oraConn->prepare($seekSql);" + vbCr
@@ -31,10 +31,10 @@ Public Class clsPhp
 
 
         For Each dc As DataColumn In dt.Columns
-            str = str + dc.ColumnName + "='{\$row[" + dc.ColumnName + "]}',"
+            str = str + dc.ColumnName + "='{$" + dc.ColumnName + "}' AND "
         Next
 
-        str = Left(str, Len(str) - 1)
+        str = Left(str, Len(str) - 5)
 
 
         Return str
@@ -150,7 +150,7 @@ Public Class clsPhp
         str = str + vbTab + "    });" + vbCr
         str = str + vbTab + "    $(""#cancel"").click(function() { history.go(-1); });" + vbCr
 
-        str = str + vbTab + "    .validate();" + vbCr
+        str = str + vbTab + "    $(""#form1"").validate();" + vbCr
 
         str = str + vbTab + "});" + vbCr
         Return str
@@ -161,9 +161,9 @@ Public Class clsPhp
         Dim i As Integer
 
         If modFlag Then
-            str = str + vbTab + "<form name=""form1"" action="""" enctype=""multipart/form-data"" method=""post""><br>" + vbCr
+            str = str + vbTab + "<form name=""form1"" id=""form1"" action="""" enctype=""multipart/form-data"" method=""post""><br>" + vbCr
         Else
-            str = str + vbTab + "<form name=""form1"" action="""" method=""post""><br>" + vbCr
+            str = str + vbTab + "<form name=""form1"" id=""form1"" action="""" method=""post""><br>" + vbCr
         End If
 
         str = str + vbTab + vbTab + "<table border=0 cellpadding=2 cellspacing=1 align='center' width='900'>" + vbCr
@@ -173,7 +173,7 @@ Public Class clsPhp
 
             str = str + vbTab + "    <td align=""right"" width=""120"" > " + dc.ColumnName + " :</td>" + vbCr
             str = str + vbTab + "    <td   align=""left"" > " + vbCr
-            str = str + vbTab + "        <input type='text' name='" + dc.ColumnName + "' value='\\'" + dc.ColumnName + " . '\\'>" + vbCr
+            str = str + vbTab + "        <input type='text' name='" + dc.ColumnName + "' value='<?php echo $" + dc.ColumnName + "; ?>'>" + vbCr
             str = str + vbTab + "    </td> " + vbCr
 
             str = str + vbTab + "</tr>" + vbCr
@@ -194,7 +194,7 @@ Public Class clsPhp
         Dim str As String
         Dim i As Integer
 
-        str = str + vbTab + "$seekSql='SELECT " + getOrderby() + " FROM " + lcase(dt.TableName) + " WHERE " + getSeekby() + "';" + vbCr
+        str = str + vbTab + "$seekSql=""SELECT * FROM " + lcase(dt.TableName) + " WHERE " + getSeekby() + """;" + vbCr
         str = str + "" + vbCr
         str = str + vbTab + "try{" + vbCr
         str = str + vbTab + "    $cursor=$oraConn->prepare($seekSql);" + vbCr
@@ -218,10 +218,10 @@ Public Class clsPhp
         Dim str As String
         Dim i As Integer
 
-        str = vbCr + vbTab + "$seekSql = 'insert into " + UCase(dt.TableName) + "(" + vbCr
+        str = vbCr + vbTab + "$seekSql = ""insert into " + UCase(dt.TableName) + "(" + vbCr
 
         For Each dc As DataColumn In dt.Columns
-            str = str + vbTab + vbTab + "'" + dc.ColumnName + "',"
+            str = str + vbTab + vbTab + dc.ColumnName + ","
         Next
         str = Left(str, Len(str) - 1)
 
@@ -230,12 +230,12 @@ Public Class clsPhp
 
 
         For Each dc As DataColumn In dt.Columns
-            str = str + vbTab + vbTab + "'{\$row[" + dc.ColumnName + "]}',"
+            str = str + vbTab + vbTab + "'{$" + dc.ColumnName + "}',"
         Next
         str = Left(str, Len(str) - 1)
 
 
-        str = str + ")';" + vbCr
+        str = str + ")"";" + vbCr
 
         Return str
     End Function
@@ -244,15 +244,15 @@ Public Class clsPhp
         Dim str As String
         Dim i As Integer
 
-        str = vbCr + vbTab + "$seekSql = 'update " + UCase(dt.TableName) + " set " + vbCr
+        str = vbCr + vbTab + "$seekSql = ""update " + UCase(dt.TableName) + " set " + vbCr
 
         For Each dc As DataColumn In dt.Columns
-            str = str + vbTab + vbTab + dc.ColumnName + "= '{\$row[" + dc.ColumnName + "]}',"
+            str = str + vbTab + vbTab + dc.ColumnName + "= '{$" + dc.ColumnName + "}',"
         Next
         str = Left(str, Len(str) - 1)
 
 
-        str = str + vbCr + " where ID='{\$md5Id}'" + "';" + vbCr
+        str = str + vbCr + " where ID='{$md5Id}'" + """;" + vbCr
 
         Return str
     End Function
@@ -339,12 +339,12 @@ Public Class clsPhp
         str = str + vbTab + "if($underUpdate){" + vbCr
         str = str + vbTab + "    $choose_tmp=str_replace($tp,"""",$tmp['sys_applib_file'][1]);" + vbCr
         str = str + vbTab + "    $choose_tmp=str_replace("".php"","""",$choose_tmp);" + vbCr
-        str = str + vbTab + "    $jsAttr=""onChange=\>""if(this.options[this.selectedIndex].value==$value[0]){ document.getElementById('link_value_$value[0]').value=self.location.href}"";" + vbCr
+        str = str + vbTab + "    $jsAttr=""onChange=\""if(this.options[this.selectedIndex].value==$value[0]){ document.getElementById('link_value_$value[0]').value=self.location.href}\"""";" + vbCr
         str = str + vbTab + "}" + vbCr
 
         str = str + vbTab + "include_once($tp.'/pub/init_path.php');" + vbCr
         str = str + vbTab + "include_once($tp.'/language/'.$LG.'/lang_util.php');" + vbCr
-        str = str + vbTab + "include_once($tp.'/language/'.$LG.'/"".radioButtonChoosePhp.php');" + vbCr
+        str = str + vbTab + "include_once($tp.'/language/'.$LG.'/radioButtonChoosePhp.php');" + vbCr
 
 
         Return str
@@ -379,7 +379,7 @@ Public Class clsPhp
         str = str + vbTab + vbTab + "if($affected_rows>0){" + vbCr
         str = str + vbTab + vbTab + vbTab + "header(""location:" + lcase(dt.TableName) + ".php""); " + vbCr
         str = str + vbTab + vbTab + "}else{" + vbCr
-        str = str + vbTab + vbTab + vbTab + "echo '<script>alert('.$language['$language['SY_DELDATA_DATAF']'].');window.history.go(-1);</script>';" + vbCr
+        str = str + vbTab + vbTab + vbTab + "echo '<script>alert(""'.$language['SY_DELDATA_DATAF'].'"");window.history.go(-1);</script>';" + vbCr
         str = str + vbTab + vbTab + "}" + vbCr
         str = str + vbTab + "break;" + vbCr
         Return str
@@ -493,7 +493,7 @@ Public Class clsPhp
         i = code.Find("<!--data_list_start-->")
         If i <> -1 Then
             code.SelectionStart = 0
-            code.SelectionLength = i - 1
+            code.SelectionLength = i
             code.SelectionBackColor = Color.gray
         End If
 

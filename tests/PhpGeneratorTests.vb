@@ -10,18 +10,18 @@ Public Class PhpGeneratorTests
     <Fact>
     Public Sub SqlNamesTheTableAndEveryColumn()
         Dim php As clsPhp = NewsGenerator()
+        ' Each SQL string is in double quotes, so its single-quoted values end nothing, and takes
+        ' the posted values that varInit loads into plain variables.
         Dim insert As String = php.createInsert()
         Dim update As String = php.createUpdate()
-        Dim seek As String = php.createSelect()
-        Assert.Contains("insert into NEWS(", insert)
-        Assert.Contains("update NEWS set", update)
-        Assert.Contains("SELECT id,title FROM news WHERE ", seek)
+        Assert.Contains("$seekSql = ""insert into NEWS(" & vbCr & vbTab & vbTab & "id," & vbTab & vbTab & "title," & vbTab & vbTab & "content) values(", insert)
+        Assert.Contains("'{$id}'," & vbTab & vbTab & "'{$title}'," & vbTab & vbTab & "'{$content}')"";", insert)
+        Assert.Contains("$seekSql = ""update NEWS set", update)
         For Each column As String In {"id", "title", "content"}
-            Assert.Contains("'" & column & "'", insert)
-            Assert.Contains("'{\$row[" & column & "]}'", insert)
-            Assert.Contains(column & "= '{\$row[" & column & "]}'", update)
-            Assert.Contains(column & "='{\$row[" & column & "]}'", seek)
+            Assert.Contains(column & "= '{$" & column & "}'", update)
         Next
+        Assert.Contains(" where ID='{$md5Id}'"";", update)
+        Assert.Contains("$seekSql=""SELECT * FROM news WHERE id='{$id}' AND title='{$title}' AND content='{$content}'"";", php.createSelect())
         Assert.Equal("id,title", php.getOrderby())
     End Sub
 
@@ -33,6 +33,21 @@ Public Class PhpGeneratorTests
         Assert.True(check > 0)
         Assert.True(code.IndexOf(php.createInsert()) > check)
         Assert.Contains("if($row['CNT']>0){", code)
+    End Sub
+
+    <Fact>
+    Public Sub PageCodeQuotesAndNamesWhatItUses()
+        Dim php As clsPhp = NewsGenerator()
+        Assert.Contains("<form name=""form1"" id=""form1"" action=""""", php.createForm(False))
+        Assert.Contains("<input type='text' name='title' value='<?php echo $title; ?>'>", php.createForm(True))
+        Dim js As String = php.CreateJS()
+        Assert.Contains("$(""#form1"").validate();", js)
+        Assert.DoesNotContain(vbTab & "    .validate", js)
+        Dim page As String = php.createAddEditCode()
+        Assert.Contains("$jsAttr=""onChange=\""if(this.options[", page)
+        Assert.Contains(".value=self.location.href}\"""";", page)
+        Assert.Contains("include_once($tp.'/language/'.$LG.'/radioButtonChoosePhp.php');", page)
+        Assert.Contains("echo '<script>alert(""'.$language['SY_DELDATA_DATAF'].'"");window.history.go(-1);</script>';", php.createDelOne())
     End Sub
 
     <Fact>
