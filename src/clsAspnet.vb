@@ -183,7 +183,7 @@ Public Class clsAspnet
                     End If
 
 
-                    Select Case CStr(drv("界面类型"))
+                    Select Case drv("界面类型").ToString()
                         Case "文本(单行)", "文本(多行)", "编辑器", "单选按钮", "下拉框", "下拉框(表默认数据)", "多重下拉列表", "上传控件(单个)", "上传控件(多个)", "获取当前经纬度", ""
 
                             htmlFormCode += "<tr>"
@@ -194,12 +194,13 @@ Public Class clsAspnet
                             ' receives the code for all qualifying fields.
                             htmlFormCode += getInfo()
                             htmlFormCode += getForHtml()
+                            fishedFlag = True
 
-                            If CStr(drv("界面类型")) = "上传控件(单个)" OrElse CStr(drv("界面类型")) = "上传控件(多个)" Then
+                            If drv("界面类型").ToString() = "上传控件(单个)" OrElse drv("界面类型").ToString() = "上传控件(多个)" Then
                                 htmlFormCode += getUploadKeyGuid()
                             End If
 
-                            If CStr(drv("界面类型")) = "获取当前经纬度" Then
+                            If drv("界面类型").ToString() = "获取当前经纬度" Then
                                 fishedFlag = False
                             End If
 
@@ -218,6 +219,10 @@ Public Class clsAspnet
 con1:
                 i += 1
             Next
+        End If
+        If fishedFlag Then
+            htmlFormCode += "</td>"
+            htmlFormCode += "</tr>"
         End If
 
         Return htmlFormCode
@@ -264,10 +269,10 @@ con1:
                         Case "文本(单行)"
                             ' A "未端口" field takes its value from the query string, falling back to
                             ' an empty string, instead of from the loaded record.
-                            If CStr(drv("是否必须")) = "未端口" Then
+                            If drv("是否必须").ToString() = "未端口" Then
 
                                 forhtmlCode += " //" & CStr(drv("提示符")) & vbCrLf _
-                                & "string " & UnderlineToCamel(CStr(drv("字段名"))) & " = !string.IsNullOrEmpty(Request.Querystring[""" & UnderlineToCamel(CStr(drv("字段名"))) & """]) ? Request.Querystring[""" & UnderlineToCamel(CStr(drv("字段名"))) & """] : """";" & vbCrLf
+                                & "string " & UnderlineToCamel(CStr(drv("字段名"))) & " = !string.IsNullOrEmpty(Request.QueryString[""" & UnderlineToCamel(CStr(drv("字段名"))) & """]) ? Request.QueryString[""" & UnderlineToCamel(CStr(drv("字段名"))) & """] : """";" & vbCrLf
 
                             Else
 
@@ -277,10 +282,10 @@ con1:
 
                             End If
                         Case "文本(多行)", "编辑器"
-                            If CStr(drv("是否必须")) = "未端口" Then
+                            If drv("是否必须").ToString() = "未端口" Then
 
                                 forhtmlCode += " //" & CStr(drv("提示符")) & vbCrLf _
-                                 & "string " & UnderlineToCamel(CStr(drv("字段名"))) & " = !string.IsNullOrEmpty(Request.Querystring[""" & UnderlineToCamel(CStr(drv("字段名"))) & """]) ? Request.Querystring[""" & UnderlineToCamel(CStr(drv("字段名"))) & """] : """";" & vbCrLf
+                                 & "string " & UnderlineToCamel(CStr(drv("字段名"))) & " = !string.IsNullOrEmpty(Request.QueryString[""" & UnderlineToCamel(CStr(drv("字段名"))) & """]) ? Request.QueryString[""" & UnderlineToCamel(CStr(drv("字段名"))) & """] : """";" & vbCrLf
 
                             Else
 

@@ -11,6 +11,9 @@ Public Class AspnetGeneratorTests
         fields.Rows.Add("user_name", "用户名", "0", "1", "1", "未填写", "文本(单行)", "0")
         fields.Rows.Add("address", "地址", "1", "1", "0", "可填写", "文本(单行)", "0")
         fields.Rows.Add("base_info", "基本信息", "0", "0", "0", "可填写", "标题", "0")
+        For Each row As String() In extra
+            fields.Rows.Add(row)
+        Next
         Dim ds As New DataSet
         ds.Tables.Add(fields)
         Dim aspnet As New clsAspnet With {.dirName2 = "News", .narrowFormWidth = 80}
@@ -81,6 +84,17 @@ Public Class AspnetGeneratorTests
         Assert.DoesNotContain("id=""hiddenuserName""", editing)
         Assert.Contains("id=""hiddenaddress""", editing)
         Assert.Contains("<table id=""tb2""", editing)
+    End Sub
+
+    <Fact>
+    Public Sub CreateFormReadsQueryStringFieldsAndEmptyCells()
+        ' page_no comes from the query string; memo has no 是否必须 and note no 界面类型.
+        Dim code As String = Generator({"page_no", "页码", "0", "0", "0", "未端口", "文本(单行)", "0"},
+            {"memo", "备注", "0", "0", "0", Nothing, "文本(单行)", "0"},
+            {"note", "说明", "0", "0", "0", "可填写", Nothing, "0"}).createForm(False)
+        Assert.Contains("string pageNo = !string.IsNullOrEmpty(Request.QueryString[""pageNo""]) ? Request.QueryString[""pageNo""] : """";", code)
+        Assert.Contains(" memo.Value = HttpUtility.HtmlDecode((string)ClsNews.sysGrid.memo)", code)
+        Assert.Contains("id=""hiddennote""", code)
     End Sub
 
     <Fact>
