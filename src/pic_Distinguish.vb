@@ -157,7 +157,11 @@ Public Class pic_Distinguish
 
         pic_rows = pic_dt.Rows.Count
         pic_cols = pic_dt.Columns.Count
-        Dim row As DataRow = pic_dt_color_change.NewRow
+        ' One row per image row, every cell DBNull until a column's pass below writes it. An image
+        ' with no rows adds nothing.
+        For y = 0 To pic_rows - 1
+            pic_dt_color_change.Rows.Add(pic_dt_color_change.NewRow)
+        Next
 
         For x = 0 To pic_cols - 1
             ' p restarts at 1 for each column, so every column gets the same sequence of
@@ -171,15 +175,7 @@ Public Class pic_Distinguish
                 b = (0.31 + p - 1) / p
                 p = b
                 If f >= b Then
-                    ' Every y writes cell x of the same row, so a later y overwrites an earlier
-                    ' one and only cell x of that row is ever set.
-                    row.Item(x) = f
-                End If
-                ' One row is added per image column, at its last y. An image with no rows adds
-                ' nothing.
-                If y = pic_rows - 1 Then
-                    pic_dt_color_change.Rows.Add(row)
-                    row = pic_dt_color_change.NewRow
+                    pic_dt_color_change.Rows(y).Item(x) = f
                 End If
             Next
         Next
@@ -607,20 +603,20 @@ Public Class pic_Distinguish
                 If sum_dot < white_distance Then
                     ' y_value was shifted up by startY, so h includes those 20 rows plus
                     ' height_value. A run from row 100 ending at row 110 gives y 80 and h 31, and
-                    ' the region is kept only if h is under max_height.
+                    ' the region is kept only if h less those 20 rows is under max_height.
                     is_line = False
                     '    计算高度
                     h_value = i - y_value + height_value
                     '    高度小于最大行高(区域小于max_height)
-                    If h_value < max_height Then
+                    If h_value - startY < max_height Then
                         '    计算x位置
                         x_value = 0 - startX
                         '    计算宽度
                         w_value = pic_cols + startX + startX
-                        ' x is stored as 0, while the width is padded by startX on both sides
-                        ' (pic_cols + 40).
+                        ' x is shifted left by startX and the width padded by startX on both
+                        ' sides (pic_cols + 40).
                         row = mem_dt.NewRow
-                        row.Item("x") = 0
+                        row.Item("x") = x_value
                         row.Item("y") = y_value
                         row.Item("w") = w_value
                         row.Item("h") = h_value
@@ -807,6 +803,7 @@ Public Class pic_Distinguish
                         ' DoEvents keeps the form responsive while it runs.
                         new_bmp = New Bitmap(bmp)
                         word = SimpleOcr.getWord(new_bmp)
+                        new_bmp.Dispose()
                         Application.DoEvents()
                     End If
                     If h_value > 1 Then

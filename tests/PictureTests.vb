@@ -29,18 +29,16 @@ Public Class PictureTests
 
     <Fact>
     Public Sub InitSumsEachPixelAndWhiteCountsFollowTheBinarisingRule()
-        ' One row: black, white, (10, 20, 30) and black. In the first row the threshold is 0.31,
-        ' so only the black pixels stay unwritten; each column writes one cell of its own row.
-        Dim picture As New Bitmap(4, 1)
-        picture.SetPixel(0, 0, Color.Black)
+        ' Row 0: black, white, (10, 20, 30) and black; row 1 black. In row 0 the threshold is 0.31,
+        ' so only its black pixels stay unwritten; in row 1 it is below 0, so every pixel is written.
+        Dim picture As New Bitmap(4, 2)
         picture.SetPixel(1, 0, Color.White)
         picture.SetPixel(2, 0, Color.FromArgb(10, 20, 30))
-        picture.SetPixel(3, 0, Color.Black)
         Dim pic As pic_Distinguish = Analysed(picture)
         Assert.Equal(New Object() {0, 765, 60, 0}, pic.pic_dt.Rows(0).ItemArray)
         pic.int_white_columns_rows()
-        Assert.Equal({4, 3, 3, 4}, pic.white_columns)
-        Assert.Equal({4, 3, 3, 4}, pic.white_rows)
+        Assert.Equal({1, 0, 0, 1}, pic.white_columns)
+        Assert.Equal({2, 0}, pic.white_rows)
     End Sub
 
     <Fact>
@@ -55,11 +53,15 @@ Public Class PictureTests
 
     <Fact>
     Public Sub AutoCutHandsTheWhiteLineToCtlCut()
-        Dim pic As pic_Distinguish = Analysed(Banded(200, 100, Color.Black, Color.White, 30, 34))
-        pic.auto_cut()
-        Dim records As DataTable = pic.Ctl_cut1.img.records
-        Assert.Equal(1, records.Rows.Count)
-        Assert.Equal(New Object() {0, 10, 240, 26}, New Object() {records.Rows(0)("x"), records.Rows(0)("y"), records.Rows(0)("w"), records.Rows(0)("h")})
+        ' The region reaches 20 rows above the line and 20 columns past each side. A picture under
+        ' 100 rows keeps lines under 20 rows high, a taller one under 50.
+        For Each height As Integer In {100, 60}
+            Dim pic As pic_Distinguish = Analysed(Banded(200, height, Color.Black, Color.White, 30, 34))
+            pic.auto_cut()
+            Dim records As DataTable = pic.Ctl_cut1.img.records
+            Assert.Equal(1, records.Rows.Count)
+            Assert.Equal(New Object() {-20, 10, 240, 26}, New Object() {records.Rows(0)("x"), records.Rows(0)("y"), records.Rows(0)("w"), records.Rows(0)("h")})
+        Next
     End Sub
 
     <Fact>
