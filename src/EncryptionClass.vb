@@ -107,7 +107,7 @@ Public Class EncryptionClass
                 '
                 Using objCs As CryptoStream = New CryptoStream(objMs, objTDES.CreateEncryptor(pKey, pIV), CryptoStreamMode.Write)
 
-                    bitResult = System.Text.Encoding.GetEncoding("iso-8859-1").GetBytes(pStrValue)
+                    bitResult = System.Text.Encoding.UTF8.GetBytes(pStrValue)
                     objCs.Write(bitResult, 0, bitResult.Length)
                 End Using
             End Using
@@ -155,7 +155,7 @@ Public Class EncryptionClass
                 '.net Version     ： 1.0 , 1.1 ，2.0
                 '
                 Using objCs As CryptoStream = New CryptoStream(objMs, objTDES.CreateDecryptor(pKey, pIV), CryptoStreamMode.Read)
-                    Using srOut As StreamReader = New StreamReader(objCs, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    Using srOut As StreamReader = New StreamReader(objCs, System.Text.Encoding.UTF8)
                         DecryptionString = srOut.ReadToEnd()
                     End Using
                 End Using

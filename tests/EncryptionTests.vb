@@ -4,9 +4,9 @@ Public Class EncryptionTests
 
     <Fact>
     Public Sub EncryptedStringDecryptsBackWithTheSameKey()
-        Dim sealed As String = New EncryptionClass("page title ä", key, iv, 0).EncryptionString
-        Assert.NotEqual("page title ä", sealed)
-        Assert.Equal("page title ä", New EncryptionClass(sealed, key, iv, 1).DecryptionString)
+        Dim sealed As String = New EncryptionClass("page title ä 标题", key, iv, 0).EncryptionString
+        Assert.NotEqual("page title ä 标题", sealed)
+        Assert.Equal("page title ä 标题", New EncryptionClass(sealed, key, iv, 1).DecryptionString)
     End Sub
 
     <Fact>
