@@ -22,9 +22,8 @@ Public Class dlg_css
             Me.RichTextBox1.AppendText("font-style: italic ;" + vbCrLf)
         End If
         If Me.underline.Checked = True Then
-            Me.RichTextBox1.AppendText("text-decoration: underline; " + vbCrLf)
-        End If
-        If Me.line_through.Checked = True Then
+            Me.RichTextBox1.AppendText("text-decoration: underline" + If(Me.line_through.Checked, " line-through", "") + "; " + vbCrLf)
+        ElseIf Me.line_through.Checked = True Then
             Me.RichTextBox1.AppendText("text-decoration: line-through; " + vbCrLf)
         End If
         If Me.is_bold.Checked = True Then

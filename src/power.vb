@@ -853,15 +853,15 @@ Public Module power
     ''' included.
     ''' </summary>
     Private Declare Function GetTempPath2A Lib "kernel32" Alias "GetTempPathA" ( _
-        ByVal nBufferLength As Long, _
-        ByVal lpBuffer As String) As Long
+        ByVal nBufferLength As Integer, _
+        ByVal lpBuffer As String) As Integer
 
     ''' <summary>
     ''' Returns nonzero when a connection to lpszUrl can be made. dwReserved has to be 0.
     ''' </summary>
     Public Declare Function InternetCheckConnection Lib "wininet.dll" Alias "InternetCheckConnectionA" ( _
         ByVal lpszUrl As String, _
-        ByVal dwFlags As Long, _
-        ByVal dwReserved As Long) As Long
+        ByVal dwFlags As Integer, _
+        ByVal dwReserved As Integer) As Integer
 
 End Module
