@@ -30,15 +30,14 @@ Public Class XMLEncrypt
         ' Only the first element with this tag is used; none found leaves elem as Nothing.
         Dim elem As XmlElement = xmlDoc.GetElementsByTagName(elementToEncrypt)(0)
         Dim encryptedXml As New EncryptedXml(xmlDoc)
-        Dim encryindt As Byte() = encryptedXml.EncryptData(elem, KeyAlg, False)
-        ReplaceEncrypted(elem, encryindt, False)
+        Dim encryptedElement As Byte() = encryptedXml.EncryptData(elem, KeyAlg, False)
+        ReplaceEncrypted(elem, encryptedElement, False)
 
     End Sub
     Public Shared Sub EncryptFile(ByVal filePath As String, ByVal rootNodeName As String)
-        Dim alg As RijndaelManaged = key
         Dim xmlDoc As New XmlDocument
         xmlDoc.Load(filePath)
-        Encrypt(xmlDoc, rootNodeName, alg)
+        Encrypt(xmlDoc, rootNodeName, key)
         xmlDoc.Save(filePath)
 
     End Sub
@@ -50,12 +49,11 @@ Public Class XMLEncrypt
 
     End Sub
     Public Shared Sub DecryptFile(ByVal filePath As String)
-        Dim alg As RijndaelManaged = key
         Dim xmlDoc As New XmlDocument
         ' Keeps whitespace nodes so the saved file keeps the loaded layout.
         xmlDoc.PreserveWhitespace = True
         xmlDoc.Load(filePath)
-        Decrypt(xmlDoc, alg)
+        Decrypt(xmlDoc, key)
         xmlDoc.Save(filePath)
 
     End Sub
