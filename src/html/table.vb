@@ -43,54 +43,54 @@ Namespace html
             g.DrawRectangle(Pens.Black, x, y, w, h)
             Dim c As Integer
             Dim r As Integer
-            Dim xc As Cell
+            Dim cell As Cell
             ' Starts at 1, so row 0 and cell (0,0) are drawn only by the outline; each (r,0) and
             ' (0,c) cell must exist or draw throws.
             For r = 1 To Me.Rows.Count - 1
-                xc = Me.get_cell(r, 0)
-                xc.draw(g)
+                cell = Me.get_cell(r, 0)
+                cell.draw(g)
             Next
             For c = 1 To Me.Columns.Count - 1
-                xc = Me.get_cell(0, c)
-                xc.draw(g)
+                cell = Me.get_cell(0, c)
+                cell.draw(g)
             Next
 
         End Sub
         Public Function get_html() As String
             Dim c As Integer
             Dim r As Integer
-            Dim s As ArrayList
-            Dim TrueBuffer As New StringBuilder
-            Dim x As Cell
-            Dim y As Integer
-            TrueBuffer.AppendLine(String.Concat("<TABLE x:str border=0 cellspacing=0 cellpadding=0 width=", Me.Width, ">"))
-            For y = 0 To (Me.Columns.Count - 1)
-                TrueBuffer.AppendLine(String.Concat("  <COL width=", Me.Columns(y).Width, " />"))
+            Dim attributes As ArrayList
+            Dim buffer As New StringBuilder
+            Dim cell As Cell
+            Dim col As Integer
+            buffer.AppendLine(String.Concat("<TABLE x:str border=0 cellspacing=0 cellpadding=0 width=", Me.Width, ">"))
+            For col = 0 To (Me.Columns.Count - 1)
+                buffer.AppendLine(String.Concat("  <COL width=", Me.Columns(col).Width, " />"))
             Next
             For r = 0 To Me.Rows.Count - 1
-                TrueBuffer.AppendLine(String.Concat("<TR height=", Me.Rows(r).Height, ">"))
+                buffer.AppendLine(String.Concat("<TR height=", Me.Rows(r).Height, ">"))
                 For c = 0 To Me.Columns.Count - 1
-                    x = Me.get_cell(r, c)
+                    cell = Me.get_cell(r, c)
                     ' Cells covered by another cell's span are left out entirely so the row keeps
                     ' its column count.
-                    If x.Skip Then
+                    If cell.Skip Then
                         Continue For
                     End If
-                    s = New ArrayList
-                    s.Add(String.Concat("class=", x.class_num))
+                    attributes = New ArrayList
+                    attributes.Add(String.Concat("class=", cell.class_num))
                     ' Span attributes are written only when not 1, the HTML default.
-                    If Not (x.ColSpan = 1) Then
-                        s.Add(String.Concat("colspan=", x.ColSpan))
+                    If Not (cell.ColSpan = 1) Then
+                        attributes.Add(String.Concat("colspan=", cell.ColSpan))
                     End If
-                    If Not (x.RowSpan = 1) Then
-                        s.Add(String.Concat("rowspan=", x.RowSpan))
+                    If Not (cell.RowSpan = 1) Then
+                        attributes.Add(String.Concat("rowspan=", cell.RowSpan))
                     End If
-                    TrueBuffer.AppendLine(String.Concat("  <td ", String.Join(" ", DirectCast(s.ToArray(GetType(String)), String())), ">", Common.filter_html_char(x.Text), "</td>"))
+                    buffer.AppendLine(String.Concat("  <td ", String.Join(" ", DirectCast(attributes.ToArray(GetType(String)), String())), ">", Common.filter_html_char(cell.Text), "</td>"))
                 Next
-                TrueBuffer.AppendLine("</TR>")
+                buffer.AppendLine("</TR>")
             Next
-            TrueBuffer.AppendLine("</TABLE>")
-            Return TrueBuffer.ToString()
+            buffer.AppendLine("</TABLE>")
+            Return buffer.ToString()
         End Function
         ''' <summary>
         ''' Linear search; the first match wins on duplicates, and a missing position returns
