@@ -43,21 +43,21 @@ Public Class pic_Distinguish
     Public Sub int_white_columns_rows()
         Dim col_result As Integer()
         Dim row_result As Integer()
-        Dim dt_len1 As Integer
-        Dim dt_len2 As Integer
+        Dim dt_cols As Integer
+        Dim dt_rows As Integer
         Dim mem_white_rows As Integer
         Dim mem_white_cols As Integer
         Dim i As Integer
         Dim j As Integer
 
-        dt_len1 = pic_dt_color_change.Columns.Count
-        dt_len2 = pic_dt_color_change.Rows.Count
-        ReDim col_result(dt_len1 - 1)
-        ReDim row_result(dt_len2 - 1)
+        dt_cols = pic_dt_color_change.Columns.Count
+        dt_rows = pic_dt_color_change.Rows.Count
+        ReDim col_result(dt_cols - 1)
+        ReDim row_result(dt_rows - 1)
 
-        For j = 0 To dt_len1 - 1
+        For j = 0 To dt_cols - 1
             mem_white_cols = 0
-            For i = 0 To dt_len2 - 1
+            For i = 0 To dt_rows - 1
                 ' Rows(i) is the y index and j is the x index. The second pass swaps the loops to
                 ' count along each row instead.
                 If Me.pic_dt_color_change.Rows(i).ItemArray(j) Is DBNull.Value Then
@@ -67,9 +67,9 @@ Public Class pic_Distinguish
             col_result(j) = mem_white_cols
         Next
         white_columns = col_result
-        For j = 0 To dt_len2 - 1
+        For j = 0 To dt_rows - 1
             mem_white_rows = 0
-            For i = 0 To dt_len1 - 1
+            For i = 0 To dt_cols - 1
                 If Me.pic_dt_color_change.Rows(j).ItemArray(i) Is DBNull.Value Then
                     mem_white_rows = mem_white_rows + 1
                 End If
@@ -85,8 +85,8 @@ Public Class pic_Distinguish
     Public Sub int_white_columns_rows1()
         ' Makes the same counts as int_white_columns_rows, but keeps them as (index, white_count)
         ' rows in the local tables cols_dt and rows_dt.
-        Dim dt_len1 As Integer
-        Dim dt_len2 As Integer
+        Dim dt_cols As Integer
+        Dim dt_rows As Integer
         Dim mem_white_rows As Integer
         Dim mem_white_cols As Integer
         Dim cols_dt As New DataTable
@@ -104,13 +104,13 @@ Public Class pic_Distinguish
         rows_dt.Columns.Add("white_count", GetType(Integer))
 
 
-        dt_len1 = pic_dt_color_change.Columns.Count
-        dt_len2 = pic_dt_color_change.Rows.Count
+        dt_cols = pic_dt_color_change.Columns.Count
+        dt_rows = pic_dt_color_change.Rows.Count
 
         i = 0
-        For j = 0 To dt_len1 - 1
+        For j = 0 To dt_cols - 1
             mem_white_cols = 0
-            For i = 0 To dt_len2 - 1
+            For i = 0 To dt_rows - 1
                 If Me.pic_dt_color_change.Rows(i).ItemArray(j) Is DBNull.Value Then
                     mem_white_cols = mem_white_cols + 1
                 End If
@@ -123,9 +123,9 @@ Public Class pic_Distinguish
 
 
         lineNo = 0
-        For i = 0 To dt_len2 - 1
+        For i = 0 To dt_rows - 1
             mem_white_rows = 0
-            For j = 0 To dt_len1 - 1
+            For j = 0 To dt_cols - 1
                 If Me.pic_dt_color_change.Rows(i).ItemArray(j) Is DBNull.Value Then
                     mem_white_rows = mem_white_rows + 1
                 End If
@@ -195,7 +195,7 @@ Public Class pic_Distinguish
         Dim col As DataColumn
         Dim row As DataRow
         Dim p_color As Color
-        Dim s_color As String
+        Dim s_color As Integer
 
         ' Clear drops rows only. The columns added below must not already exist, or Columns.Add
         ' throws DuplicateNameException.
@@ -243,7 +243,7 @@ Public Class pic_Distinguish
         Dim j As Integer
         Dim row_2_color As DataRow
         Dim p_color As Color
-        Dim s_color As String
+        Dim s_color As Integer
 
         dlg_progress.lbl_caozuo_miaoshu.Text = "正在自动切分"
         pic_dt_2_color.Clear()
@@ -295,7 +295,7 @@ Public Class pic_Distinguish
         Dim row As DataRow
 
         Dim p_color As Color
-        Dim s_color As String
+        Dim s_color As Integer
 
         dlg_progress.lbl_caozuo_miaoshu.Text = "正在自动切分"
         pic_dt.Clear()
@@ -584,7 +584,7 @@ Public Class pic_Distinguish
                     sum_dot = sum_dot + 1
                 End If
             Next
-            If sum_dot >= pic_cols * 1 Then
+            If sum_dot >= pic_cols Then
                 white_flag = True
             End If
             '   根据一行上的白点数量计算出是不是一行,并且根据行之间是不是没有紧挨着划分不同的区域(20),
