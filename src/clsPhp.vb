@@ -4,7 +4,7 @@ Public Class clsPhp
 
     Public Function createCheckExist() As String
         Dim str As String
-        str = str + vbTab + "$seekSql=""SELECT count(*) AS cnt FROM " & lcase(dt.TableName) & " WHERE " & getSeekby() & """;" + vbCr
+        str = str + vbTab + "$seekSql=""SELECT count(*) AS cnt FROM " & LCase(dt.TableName) & " WHERE " & getSeekby() & """;" + vbCr
 
         str = str + vbTab + "try{" + vbCr
         str = str + vbTab + vbTab + "$cursor=$oraConn->prepare($seekSql);" + vbCr
@@ -158,7 +158,6 @@ Public Class clsPhp
 
     Public Function createForm(ByVal modFlag As Boolean) As String
         Dim str As String
-        Dim i As Integer
 
         If modFlag Then
             str = str + vbTab + "<form name=""form1"" id=""form1"" action="""" enctype=""multipart/form-data"" method=""post""><br>" + vbCr
@@ -192,9 +191,8 @@ Public Class clsPhp
 
     Public Function createSelect() As String
         Dim str As String
-        Dim i As Integer
 
-        str = str + vbTab + "$seekSql=""SELECT * FROM " + lcase(dt.TableName) + " WHERE " + getSeekby() + """;" + vbCr
+        str = str + vbTab + "$seekSql=""SELECT * FROM " + LCase(dt.TableName) + " WHERE " + getSeekby() + """;" + vbCr
         str = str + "" + vbCr
         str = str + vbTab + "try{" + vbCr
         str = str + vbTab + "    $cursor=$oraConn->prepare($seekSql);" + vbCr
@@ -206,7 +204,7 @@ Public Class clsPhp
         str = str + vbTab + "while ($row = $cursor->fetchRow(DB_FETCHMODE_ASSOC)){" + vbCr
 
         For Each dc As DataColumn In dt.Columns
-            str = str + vbTab + vbTab + "echo """ + UCase(lcase(dt.TableName)) + "." + dc.ColumnName + "="".$row['" + UCase(dc.ColumnName) + "'].""<br>"";" + vbCr
+            str = str + vbTab + vbTab + "echo """ + UCase(LCase(dt.TableName)) + "." + dc.ColumnName + "="".$row['" + UCase(dc.ColumnName) + "'].""<br>"";" + vbCr
         Next
 
         str = str + vbTab + "}" + vbCr
@@ -216,7 +214,6 @@ Public Class clsPhp
 
     Public Function createInsert() As String
         Dim str As String
-        Dim i As Integer
 
         str = vbCr + vbTab + "$seekSql = ""insert into " + UCase(dt.TableName) + "(" + vbCr
 
@@ -242,7 +239,6 @@ Public Class clsPhp
 
     Public Function createUpdate() As String
         Dim str As String
-        Dim i As Integer
 
         str = vbCr + vbTab + "$seekSql = ""update " + UCase(dt.TableName) + " set " + vbCr
 
@@ -288,7 +284,7 @@ Public Class clsPhp
         str = str + vbTab + "}" + vbCr
 
 
-        str = str + vbTab + "echo '<script>alert(""增加成功!""); self.location.href=""" + lcase(dt.TableName) + ".php"";window.history.go(-1);</script>';" + vbCr
+        str = str + vbTab + "echo '<script>alert(""增加成功!""); self.location.href=""" + LCase(dt.TableName) + ".php"";window.history.go(-1);</script>';" + vbCr
 
         str = str + "}" + vbCr
 
@@ -311,7 +307,7 @@ Public Class clsPhp
         str = str + vbTab + "    $cursor=$oraConn->prepare($seekSql);" + vbCr
         str = str + vbTab + "    $cursor->execute();" + vbCr
 
-        str = str + vbTab + "echo '<script>alert(""更新成功!""); self.location.href=""" + lcase(dt.TableName) + ".php"";window.history.go(-1);</script>';" + vbCr
+        str = str + vbTab + "echo '<script>alert(""更新成功!""); self.location.href=""" + LCase(dt.TableName) + ".php"";window.history.go(-1);</script>';" + vbCr
         str = str + "} " + vbCr
 
         Return str
@@ -335,7 +331,7 @@ Public Class clsPhp
         str = str + vbTab + vbTab + "$modFlag=false;" + vbCr
         str = str + vbTab + "} " + vbCr
 
-        str = str + createDataListGL(lcase(dt.TableName) + ".php", vbTab + "id='tselect_value_$value[0]' name='tselect_value_$value[0]'") + vbCr
+        str = str + createDataListGL(LCase(dt.TableName) + ".php", vbTab + "id='tselect_value_$value[0]' name='tselect_value_$value[0]'") + vbCr
         str = str + vbTab + "if($underUpdate){" + vbCr
         str = str + vbTab + "    $choose_tmp=str_replace($tp,"""",$tmp['sys_applib_file'][1]);" + vbCr
         str = str + vbTab + "    $choose_tmp=str_replace("".php"","""",$choose_tmp);" + vbCr
@@ -356,7 +352,7 @@ Public Class clsPhp
         str = str + vbTab + "if($_POST['ID']!=''){" + vbCr
         str = str + vbTab + "try{" + vbCr
         str = str + vbTab + vbTab + "$callCommon=new common();" + vbCr
-        str = str + vbTab + vbTab + "$res=$callCommon->deleteOneData('" + UCase(lcase(dt.TableName)) + "',$_POST['ID']);" + vbCr
+        str = str + vbTab + vbTab + "$res=$callCommon->deleteOneData('" + UCase(LCase(dt.TableName)) + "',$_POST['ID']);" + vbCr
         str = str + vbTab + "}catch(Exception $e){" + vbCr
         str = str + vbTab + "    die('del' . $e->getCode() . ' - ' . $e->getMessage());" + vbCr
         str = str + vbTab + "}" + vbCr
@@ -375,9 +371,9 @@ Public Class clsPhp
         Dim str As String
         str = str + vbTab + "case 'deleteOneData':" + vbCr
         str = str + vbTab + vbTab + "$operLogin=new common();" + vbCr
-        str = str + vbTab + vbTab + "$affected_rows=$operLogin->deleteOneData('" + lcase(dt.TableName) + "',$id);" + vbCr
+        str = str + vbTab + vbTab + "$affected_rows=$operLogin->deleteOneData('" + LCase(dt.TableName) + "',$id);" + vbCr
         str = str + vbTab + vbTab + "if($affected_rows>0){" + vbCr
-        str = str + vbTab + vbTab + vbTab + "header(""location:" + lcase(dt.TableName) + ".php""); " + vbCr
+        str = str + vbTab + vbTab + vbTab + "header(""location:" + LCase(dt.TableName) + ".php""); " + vbCr
         str = str + vbTab + vbTab + "}else{" + vbCr
         str = str + vbTab + vbTab + vbTab + "echo '<script>alert(""'.$language['SY_DELDATA_DATAF'].'"");window.history.go(-1);</script>';" + vbCr
         str = str + vbTab + vbTab + "}" + vbCr
@@ -486,15 +482,13 @@ Public Class clsPhp
         Return str
     End Function
     Public Sub colorCode(ByVal code As RichTextBox)
-        Dim tmp As String
         Dim i As Integer
-        Dim findEnd As Integer = 0
 
         i = code.Find("<!--data_list_start-->")
         If i <> -1 Then
             code.SelectionStart = 0
             code.SelectionLength = i
-            code.SelectionBackColor = Color.gray
+            code.SelectionBackColor = Color.Gray
         End If
 
 
@@ -503,7 +497,7 @@ Public Class clsPhp
 
             code.SelectionStart = i + 1
             code.SelectionLength = code.TextLength - i - 1
-            code.SelectionBackColor = Color.gray
+            code.SelectionBackColor = Color.Gray
         End If
     End Sub
 End Class
