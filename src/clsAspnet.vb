@@ -156,17 +156,16 @@ Public Class clsAspnet
 
         Dim i As Integer = 0
 
-        Dim fishedFlag As Boolean = False
-        fishedFlag = False
+        Dim rowOpen As Boolean = False
         Dim n As Integer = 0
 
         If dt.Rows.Count > 0 Then
             For Each drv As DataRow In dt.Rows
                 If modFlag AndAlso Not (IsDBNull(drv("修改时不可修改")) OrElse CStr(drv("修改时不可修改")).Length = 0) _
                 AndAlso CStr(drv("修改时不可修改")) = "1" Then
-                    ' Jumping to con1 still advances i, so i keeps counting every row, skipped or
+                    ' Jumping to nextRow still advances i, so i keeps counting every row, skipped or
                     ' not.
-                    GoTo con1
+                    GoTo nextRow
                 ElseIf Not (IsDBNull(drv("是否必须")) OrElse CStr(drv("是否必须")).Length = 0) _
                 AndAlso Not CStr(drv("是否必须")) = "未端口" _
                 AndAlso Not (IsDBNull(drv("提示符")) OrElse CStr(drv("提示符")).Length = 0) Then
@@ -176,8 +175,8 @@ Public Class clsAspnet
                     ' id, e.g. the third such row gives tb3.
                     n += 1
 
-                    If fishedFlag Then
-                        fishedFlag = False
+                    If rowOpen Then
+                        rowOpen = False
                         htmlFormCode += "</td>"
                         htmlFormCode += "</tr>"
                     End If
@@ -194,14 +193,14 @@ Public Class clsAspnet
                             ' receives the code for all qualifying fields.
                             htmlFormCode += getInfo()
                             htmlFormCode += getForHtml()
-                            fishedFlag = True
+                            rowOpen = True
 
                             If drv("界面类型").ToString() = "上传控件(单个)" OrElse drv("界面类型").ToString() = "上传控件(多个)" Then
                                 htmlFormCode += getUploadKeyGuid()
                             End If
 
                             If drv("界面类型").ToString() = "获取当前经纬度" Then
-                                fishedFlag = False
+                                rowOpen = False
                             End If
 
 
@@ -216,11 +215,11 @@ Public Class clsAspnet
 
                     End Select
                 End If
-con1:
+nextRow:
                 i += 1
             Next
         End If
-        If fishedFlag Then
+        If rowOpen Then
             htmlFormCode += "</td>"
             htmlFormCode += "</tr>"
         End If
