@@ -51,20 +51,11 @@ Public Class EncryptionClass
             Return
         End If
 
-        Dim bitKey As Byte()
-        Dim bitIV As Byte()
-        Dim bitResult As Byte()
-
-        bitKey = CheckEncryptionKey
-        bitIV = CheckEncryptionIV
-
         Select Case pInt
             Case 0
-                SymmetricEncryptionString(pStrValue, bitKey, bitIV)
-                bitResult = System.Text.Encoding.GetEncoding("iso-8859-1").GetBytes(EncryptionString)
+                SymmetricEncryptionString(pStrValue, CheckEncryptionKey, CheckEncryptionIV)
             Case 1
-                SymmetricDecryptionString(pStrValue, bitKey, bitIV)
-                bitResult = System.Text.Encoding.GetEncoding("iso-8859-1").GetBytes(DecryptionString)
+                SymmetricDecryptionString(pStrValue, CheckEncryptionKey, CheckEncryptionIV)
             Case Else
                 Throw New Exception("The value of pInt's parameter must be  0 or 1.")
         End Select
