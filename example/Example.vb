@@ -1,5 +1,5 @@
-' The library's one example: does the host program's part for a few of its jobs and prints what
-' they give. Start it with a picture's path to see that picture cut into regions.
+' The library's one example: does the host program's part for a few of its classes and prints
+' what they give. Start it with a picture's path to see that picture cut into regions.
 Module Example
     Sub Main(ByVal args As String())
         ' PHP code to add a row to a small table.

@@ -1,6 +1,6 @@
 ''' <summary>
-''' A file menu list that power.vb creates when it starts; declared without members, as no job
-''' uses it.
+''' A file menu list that power.vb creates when it starts; declared without members, as
+''' nothing in this library uses it.
 ''' </summary>
 Public Class recent_file_menu
 End Class

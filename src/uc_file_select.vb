@@ -1,6 +1,6 @@
 ''' <summary>
 ''' A control of the program that power.vb names only in signatures; declared without members, as
-''' no job uses it.
+''' nothing in this library uses it.
 ''' </summary>
 Public Class uc_file_select
     Inherits UserControl
