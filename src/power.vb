@@ -829,7 +829,7 @@ Public Module power
     ''' most nSize characters, terminator included, into lpReturnedString and returns the count
     ''' without the terminator. A value that does not fit comes back cut to nSize - 1 characters.
     ''' </summary>
-    Private Declare Function GetPrivateProfileString2A Lib "kernel32" Alias "GetPrivateProfileStringA" ( _
+    Private Declare Function GetPrivateProfileStringA Lib "kernel32" Alias "GetPrivateProfileStringA" ( _
         ByVal lpApplicationName As String, _
         ByVal lpKeyName As String, _
         ByVal lpDefault As String, _
@@ -841,7 +841,7 @@ Public Module power
     ''' Windows creates the file if it does not exist. A Nothing lpKeyName removes the whole
     ''' section, and a Nothing lpString removes just that key. The result is zero on failure.
     ''' </summary>
-    Private Declare Function WritePrivateProfileString2A Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
+    Private Declare Function WritePrivateProfileStringA Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
         ByVal lpApplicationName As String, _
         ByVal lpKeyName As String, _
         ByVal lpString As String, _
@@ -852,7 +852,7 @@ Public Module power
     ''' length. When the buffer is too small it returns the size needed instead, terminator
     ''' included.
     ''' </summary>
-    Private Declare Function GetTempPath2A Lib "kernel32" Alias "GetTempPathA" ( _
+    Private Declare Function GetTempPathA Lib "kernel32" Alias "GetTempPathA" ( _
         ByVal nBufferLength As Integer, _
         ByVal lpBuffer As String) As Integer
 
